@@ -19,7 +19,7 @@ Public Class rapid
             driveLetterStr = Mid(dir_dst.FullName, 1, 2)
 
             ' The first two characters of the full path name the drive, e.g. "E:" from
-            ' "E:\backup"; this same prefix is reused to build the destination paths below.
+            ' "E:\backup".
             Dim di As IO.DriveInfo = New IO.DriveInfo(driveLetterStr)
 
             'check if drive is ready
@@ -39,7 +39,7 @@ Public Class rapid
                         If (fsi_And_dst.Attributes And IO.FileAttributes.ReadOnly) <> 0 Then
                             fsi_And_dst.Attributes = fsi_And_dst.Attributes And IO.FileAttributes.Normal
                         End If
-                        IO.File.Delete(driveLetterStr & fsi_And_dst.Name)
+                        IO.File.Delete(fsi_And_dst.FullName)
                     End If
                     'if its a directory
                     If TypeOf fsi_And_dst Is IO.DirectoryInfo Then
@@ -50,11 +50,11 @@ Public Class rapid
                                 If (fsi_And_dst_sub.Attributes And IO.FileAttributes.ReadOnly) <> 0 Then
                                     fsi_And_dst_sub.Attributes = fsi_And_dst_sub.Attributes And IO.FileAttributes.Normal
                                 End If
-                                IO.File.Delete(driveLetterStr & fsi_And_dst_sub.Name)
+                                IO.File.Delete(fsi_And_dst_sub.FullName)
                             End If
                         Next
 
-                        IO.Directory.Delete(driveLetterStr & fsi_And_dst.Name, recursive:=True)
+                        IO.Directory.Delete(fsi_And_dst.FullName, recursive:=True)
                     End If
                 Next
 
@@ -76,11 +76,11 @@ Public Class rapid
 
         'writing the file/directory to the specified destination finally
         For Each fsi_And In fsi_inside
-            ' Only the files directly inside each first-level subfolder are copied; deeper folders
-            ' are not descended into.
+            ' Each first-level subfolder gets its files copied one by one and its own subfolders
+            ' copied whole.
             If TypeOf fsi_And Is IO.DirectoryInfo Then
                 'its a directory
-                dir_dst = New IO.DirectoryInfo(driveLetterStr & fsi_And.Name)
+                dir_dst = New IO.DirectoryInfo(IO.Path.Combine(dst, fsi_And.Name))
                 If Not dir_dst.Exists Then
                     dir_dst.Create()
                 End If
@@ -98,6 +98,12 @@ Public Class rapid
                         Catch ex As Exception
                             MessageBox.Show(ex.Message, "error 101", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
+                    Else
+                        Try
+                            My.Computer.FileSystem.CopyDirectory(fsi_property_wx.FullName, IO.Path.Combine(dir_dst_comp_name, fsi_property_wx.Name), True)
+                        Catch ex As Exception
+                            MessageBox.Show(ex.Message, "error 101", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        End Try
                     End If
 
                 Next
@@ -105,7 +111,7 @@ Public Class rapid
 
             Else
                 'its a file
-                dir_dst = New IO.DirectoryInfo(driveLetterStr & dir_src.Name)
+                dir_dst = New IO.DirectoryInfo(IO.Path.Combine(dst, New IO.DirectoryInfo(src).Name))
                 If Not dir_dst.Exists Then
                     dir_dst.Create()
                 End If
