@@ -89,18 +89,18 @@ Public Class rapid
                 dir_src = fsi_And
 
                 fsi_inside_src = dir_src.GetFileSystemInfos
-                For Each fsi_property_wx In fsi_inside_src
-                    If TypeOf fsi_property_wx Is IO.FileInfo Then
+                For Each fsi_And_src In fsi_inside_src
+                    If TypeOf fsi_And_src Is IO.FileInfo Then
                         Try
                             ' Existing files are overwritten; a failing file is reported and the
                             ' loop goes on with the next one.
-                            CType(fsi_property_wx, IO.FileInfo).CopyTo(dir_dst_comp_name & "\" & fsi_property_wx.Name, True)
+                            CType(fsi_And_src, IO.FileInfo).CopyTo(dir_dst_comp_name & "\" & fsi_And_src.Name, True)
                         Catch ex As Exception
                             MessageBox.Show(ex.Message, "error 101", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     Else
                         Try
-                            My.Computer.FileSystem.CopyDirectory(fsi_property_wx.FullName, IO.Path.Combine(dir_dst_comp_name, fsi_property_wx.Name), True)
+                            My.Computer.FileSystem.CopyDirectory(fsi_And_src.FullName, IO.Path.Combine(dir_dst_comp_name, fsi_And_src.Name), True)
                         Catch ex As Exception
                             MessageBox.Show(ex.Message, "error 101", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
