@@ -257,14 +257,14 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        process_killer()
+        reset_boxes()
     End Sub
 
     ''' <summary>
     ''' Runs at load to make every destination editable and every box empty. Each reset fires
     ''' TextChanged with length 0, which is a no-op.
     ''' </summary>
-    Private Sub process_killer()
+    Private Sub reset_boxes()
         TextBox2.ReadOnly = False
         TextBox3.ReadOnly = False
         TextBox4.ReadOnly = False
