@@ -158,9 +158,9 @@ Public Class Form1
 
 
     ''' <summary>
-    ''' Returns a boxed Boolean taken from the "Clear destination" checkbox.
+    ''' Returns whether the "Clear destination" checkbox is ticked.
     ''' </summary>
-    Public Function clear_dest() As Object
+    Public Function clear_dest() As Boolean
         If CheckBox1.Checked = True Then
             Return True
         Else
